@@ -1,0 +1,122 @@
+Public Class Cnl
+
+    Private Sub T1_KeyPress(sender As Object, e As KeyPressEventArgs) Handles t1.KeyPress
+        ' Backspace passes untouched so the user can still edit the box.
+        If e.KeyChar <> ChrW(Keys.Back) Then
+            If Char.IsNumber(e.KeyChar) = True Or e.KeyChar = ChrW(Keys.Enter) Then
+            Else
+                MessageBox.Show("Invalid Input! Numbers Only.", "Error Message", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                ' Marking the key handled drops it from the text box.
+                e.Handled = True
+            End If
+        End If
+
+    End Sub
+
+    Private Sub T2_KeyPress(sender As Object, e As KeyPressEventArgs) Handles t2.KeyPress
+        If e.KeyChar <> ChrW(Keys.Back) Then
+            If Char.IsNumber(e.KeyChar) = True Or e.KeyChar = ChrW(Keys.Enter) Then
+                ' Enter here submits at once through Out_cnl, without the x1 < x2 test in
+                ' OK_Button_Click.
+                If e.KeyChar = ChrW(Keys.Enter) Then
+                    Out_cnl()
+
+                End If
+            Else
+                MessageBox.Show("Invalid Input! Numbers Only.", "Error Message", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                e.Handled = True
+            End If
+        End If
+    End Sub
+
+
+    Private Sub OK_Button_Click(sender As Object, e As EventArgs) Handles OK_Button.Click
+
+        ' t2 should be always bigger then t1
+        Dim i_df As Int16
+        ' A negative difference means t2 exceeds t1, e.g. 5 - 10 = -5 passes; equal values are
+        ' rejected.
+        i_df = Convert.ToInt16(t1.Text) - Convert.ToInt16(t2.Text)
+
+        If i_df >= 0 Then
+            MsgBox("x2 should be greater than x1")
+        Else
+            Out_cnl()
+        End If
+    End Sub
+
+    Private Sub Cancel_Button_Click(sender As Object, e As EventArgs) Handles Cancel_Button.Click
+        DialogResult = System.Windows.Forms.DialogResult.Cancel
+        ' Cancel clears the shared Gmem picks and sets result to 1.
+        Gmem.t_pick = 0
+        Gmem.t_search = Nothing
+        Gmem.t_add = Nothing
+        Gmem.result = 1
+        t1.Text = ""
+        Close()
+    End Sub
+
+    Private Sub Cnl_Activated(sender As Object, e As EventArgs) Handles MyBase.Activated
+        ' langueage enternational block start ---------------------
+        Dim t1 As String = ""
+        Dim t2 As String = ""
+        Dim rb1 As String = ""
+        Dim rb2 As String = ""
+        ' Activated fires on each focus, so labels follow a changed setting; values other than 1
+        ' or 2 leave them blank.
+        If My.Settings.setting_languege = 1 Then
+            t1 = "fra"
+        End If
+        If My.Settings.setting_languege = 1 Then
+            rb2 = "Skap en ny list"
+        End If
+        If My.Settings.setting_languege = 1 Then
+            t2 = "til"
+        End If
+        If My.Settings.setting_languege = 1 Then
+            rb1 = "Legg til Import list"
+        End If
+        If My.Settings.setting_languege = 2 Then
+            t1 = "from"
+        End If
+        If My.Settings.setting_languege = 2 Then
+            rb2 = "Create new list"
+        End If
+        If My.Settings.setting_languege = 2 Then
+            rb1 = "Add to the current Import list"
+        End If
+
+        If My.Settings.setting_languege = 2 Then
+            t2 = "to"
+        End If
+        l1.Text = t1
+        l2.Text = t2
+        rb_new.Text = rb2
+        rb_c.Text = rb1
+        ' langueage enternational block end  ---------------------
+    End Sub
+
+    Private Sub Out_cnl()
+        ' Only the end number is capped; empty text makes Convert.ToInt16 throw.
+        If Convert.ToInt16(t2.Text) > 2000 Then
+            MsgBox("Not allow more 2000 ")
+        Else
+            If rb_new.Checked = True Then
+                ' 2 starts a new list, 1 adds to the current import list.
+                Gmem.cln_mode = 2
+            Else
+                Gmem.cln_mode = 1
+            End If
+            Gmem.cln_f = Convert.ToInt16(t1.Text)
+            Gmem.cln_t = Convert.ToInt16(t2.Text)
+            Me.Close()
+        End If
+    End Sub
+
+    Private Sub Cnl_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+
+        ' A new list is the default choice.
+        rb_new.Checked = True
+
+    End Sub
+End Class
