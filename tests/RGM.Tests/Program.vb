@@ -43,4 +43,45 @@ Friend Module Program
         If failure IsNot Nothing Then Throw New TargetInvocationException(failure)
     End Sub
 
+    ''' <summary>Fills the program's list as an import leaves it: dtable, then the grid.</summary>
+    Friend Sub Fill(ParamArray names() As String)
+        Dim main = Forms.Import_form
+        If main.dtable.Columns.Count = 0 Then main.dtable.Columns.Add("Name", GetType(String))
+        main.dtable.Clear()
+        For Each name In names
+            main.dtable.Rows.Add(name)
+        Next
+        main.Refresh_DG()
+    End Sub
+
+    ''' <summary>The texts of the message boxes that Click answered, in order.</summary>
+    Friend ReadOnly Messages As New List(Of String)
+
+    ''' <summary>
+    ''' Answers the modal windows that the test's next steps open, one answer each, in order, once
+    ''' each window is shown. Called on the program's thread, before the step that opens them.
+    ''' </summary>
+    Friend Sub Answer(ParamArray answers() As Action(Of Form))
+        Dim pending As New Queue(Of Action(Of Form))(answers)
+        Dim answered As Form = Nothing
+        Dim poll As New Windows.Forms.Timer With {.Interval = 50}
+        AddHandler poll.Tick, Sub()
+                                  If answered IsNot Nothing AndAlso answered.Visible Then Return
+                                  Dim shown = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(f) f.Modal AndAlso f.Visible)
+                                  If shown Is Nothing Then Return
+                                  answered = shown
+                                  pending.Dequeue()(shown)
+                                  If pending.Count = 0 Then poll.Dispose()
+                              End Sub
+        poll.Start()
+    End Sub
+
+    ''' <summary>An answer that notes a message box's text and clicks its button of that text.</summary>
+    Friend Function Click(button As String) As Action(Of Form)
+        Return Sub(box)
+                   Messages.Add(CStr(box.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(box)))
+                   box.Controls.OfType(Of Button)().Single(Function(b) b.Text = button).PerformClick()
+               End Sub
+    End Function
+
 End Module
