@@ -84,4 +84,12 @@ Friend Module Program
                End Sub
     End Function
 
+    ''' <summary>An answer that types a path into a file dialog and clicks its button of that text.</summary>
+    Friend Function Choose(file As String, button As String) As Action(Of Form)
+        Return Sub(dialog)
+                   dialog.Controls.OfType(Of ComboBox)().Single(Function(b) b.GetType() Is GetType(ComboBox) AndAlso b.DropDownStyle = ComboBoxStyle.DropDown).Text = file
+                   dialog.Controls.OfType(Of Button)().Single(Function(b) b.Text = button).PerformClick()
+               End Sub
+    End Function
+
 End Module
