@@ -24,10 +24,12 @@ Friend Module Program
             thread.SetApartmentState(ApartmentState.STA)
             thread.IsBackground = True
             thread.Start()
-            While Application.OpenForms.Count = 0 OrElse Not Application.OpenForms(0).Visible
+            Dim started As Form = Nothing
+            While started Is Nothing
                 Thread.Sleep(50)
+                started = Application.OpenForms.OfType(Of RGM.Import_form)().FirstOrDefault(Function(f) f.Visible AndAlso f IsNot main)
             End While
-            main = Application.OpenForms(0)
+            main = started
         End If
         Dim failure As Exception = Nothing
         Dim done As New ManualResetEvent(False)
@@ -59,18 +61,20 @@ Friend Module Program
 
     ''' <summary>
     ''' Answers the modal windows that the test's next steps open, one answer each, in order, once
-    ''' each window is shown. Called on the program's thread, before the step that opens them.
+    ''' each window is on top (a dialog again after the message box it opened was answered). Called
+    ''' on the program's thread, before the step that opens them.
     ''' </summary>
     Friend Sub Answer(ParamArray answers() As Action(Of Form))
         Dim pending As New Queue(Of Action(Of Form))(answers)
         Dim answered As Form = Nothing
         Dim poll As New Windows.Forms.Timer With {.Interval = 50}
         AddHandler poll.Tick, Sub()
-                                  If answered IsNot Nothing AndAlso answered.Visible Then Return
                                   Dim shown = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(f) f.Modal AndAlso f.Visible)
-                                  If shown Is Nothing Then Return
+                                  If shown Is Nothing Then answered = Nothing
+                                  If shown Is Nothing OrElse shown Is answered Then Return
                                   answered = shown
-                                  pending.Dequeue()(shown)
+                                  Dim reply = pending.Dequeue()
+                                  shown.BeginInvoke(Sub() reply(shown))
                                   If pending.Count = 0 Then poll.Dispose()
                               End Sub
         poll.Start()
@@ -91,5 +95,10 @@ Friend Module Program
                    dialog.Controls.OfType(Of Button)().Single(Function(b) b.Text = button).PerformClick()
                End Sub
     End Function
+
+    ''' <summary>Raises an event of a form, control or menu item through its On... method.</summary>
+    Friend Sub Raise(target As Object, method As String, e As EventArgs)
+        target.GetType().GetMethod(method, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(target, {e})
+    End Sub
 
 End Module
