@@ -19,7 +19,7 @@ Friend Module Program
     End Property
 
     Friend Sub Run(body As Action)
-        If main Is Nothing OrElse main.IsDisposed Then
+        If main Is Nothing OrElse main.IsDisposed OrElse Not main.Visible Then
             Dim thread As New Thread(Sub() RGM.My.MyApplication.Main(New String() {}))
             thread.SetApartmentState(ApartmentState.STA)
             thread.IsBackground = True
@@ -45,7 +45,7 @@ Friend Module Program
         If failure IsNot Nothing Then Throw New TargetInvocationException(failure)
     End Sub
 
-    ''' <summary>Fills the program's list as an import leaves it: dtable, then the grid.</summary>
+    ''' <summary>Fills the program's list as an import leaves it: dtable, the grid and the count.</summary>
     Friend Sub Fill(ParamArray names() As String)
         Dim main = Forms.Import_form
         If main.dtable.Columns.Count = 0 Then main.dtable.Columns.Add("Name", GetType(String))
@@ -54,6 +54,7 @@ Friend Module Program
             main.dtable.Rows.Add(name)
         Next
         main.Refresh_DG()
+        main.Show_datacount()
     End Sub
 
     ''' <summary>The texts of the message boxes that Click answered, in order.</summary>
