@@ -59,13 +59,6 @@ Public Class ExportTests
                     End Sub)
     End Sub
 
-    Private Shared Function Find(text As String) As Action(Of Form)
-        Return Sub(f)
-                   Program.Forms.Add_.t1.Text = text
-                   Program.Forms.Add_.OK_Button.PerformClick()
-               End Sub
-    End Function
-
     ''' <summary>The grid is read column by column, so the last match is the one lowest in the last column.</summary>
     <Fact>
     Public Sub Search_selects_the_last_match_or_reports_none()
@@ -76,11 +69,11 @@ Public Class ExportTests
                         export.dg2.Rows.Add("Anna", "Bo")
                         export.dg2.Rows.Add("anna", "ANNA")
                         export.dg2.Rows.Add("Bo", "Cato")
-                        Program.Answer(Find("anna"))
+                        Program.Answer(Program.Enter("anna"))
                         export.cmenu_e_search.PerformClick()
                         Assert.Same(export.dg2.Rows(1).Cells(1), export.dg2.CurrentCell)
                         Assert.True(export.dg2.Rows(1).Selected)
-                        Program.Answer(Find("Ann"), Program.Click("OK"))
+                        Program.Answer(Program.Enter("Ann"), Program.Click("OK"))
                         export.cmenu_e_search.PerformClick()
                         Assert.Equal(If(RGM.My.Settings.setting_languege = 1, "Ingen data funnet", "No data found"), Program.Messages.Last())
                     End Sub)

@@ -23,10 +23,7 @@ Public Class ListTests
         Program.Run(Sub()
                         Dim add = Program.Forms.Add_
                         Program.Fill("Anna")
-                        Program.Answer(Sub(f)
-                                           add.t1.Text = "Bo"
-                                           add.OK_Button.PerformClick()
-                                       End Sub)
+                        Program.Answer(Program.Enter("Bo"))
                         Program.Forms.Import_form.menu_add.PerformClick()
                         Assert.Equal({"Anna", "Bo"}, Names())
                         Assert.EndsWith(": 2", Program.Forms.Import_form.l_c.Text)

@@ -102,4 +102,12 @@ Friend Module Program
         target.GetType().GetMethod(method, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(target, {e})
     End Sub
 
+    ''' <summary>An answer that types a text into the Add_ dialog (add or search) and clicks OK.</summary>
+    Friend Function Enter(text As String) As Action(Of Form)
+        Return Sub(dialog)
+                   Forms.Add_.t1.Text = text
+                   Forms.Add_.OK_Button.PerformClick()
+               End Sub
+    End Function
+
 End Module

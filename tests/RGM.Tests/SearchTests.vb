@@ -4,18 +4,11 @@ Public Class SearchTests
     Public Sub Search_selects_the_last_whole_cell_match_or_reports_none()
         Program.Run(Sub()
                         Dim main = Program.Forms.Import_form
-                        Dim add = Program.Forms.Add_
                         Program.Fill("Anna", "Bo", "anna", "Cato")
-                        Program.Answer(Sub(f)
-                                           add.t1.Text = "ANNA"
-                                           add.OK_Button.PerformClick()
-                                       End Sub)
+                        Program.Answer(Program.Enter("ANNA"))
                         main.menu_search.PerformClick()
                         Assert.Equal({2}, main.dg1.SelectedRows.Cast(Of DataGridViewRow)().Select(Function(r) r.Index))
-                        Program.Answer(Sub(f)
-                                           add.t1.Text = "Ann"
-                                           add.OK_Button.PerformClick()
-                                       End Sub, Program.Click("OK"))
+                        Program.Answer(Program.Enter("Ann"), Program.Click("OK"))
                         main.menu_search.PerformClick()
                         Assert.Equal(If(RGM.My.Settings.setting_languege = 1, "Ingen data funnet", "No data found"), Program.Messages.Last())
                     End Sub)
