@@ -10,12 +10,8 @@ Namespace Global.Microsoft.Office.Interop.Excel
         ''' Setting True shows the open workbooks: each one that has no file yet is saved as BookN.xlsx
         ''' (the next free N) in the user's documents folder, and is saved again on every change.
         ''' </summary>
-        Public Property Visible As Boolean
-            Get
-                Return m_visible
-            End Get
+        Public WriteOnly Property Visible As Boolean
             Set(value As Boolean)
-                m_visible = value
                 If Not value Then Return
                 Dim folder = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments)
                 For Each book In Workbooks.Open
@@ -30,7 +26,6 @@ Namespace Global.Microsoft.Office.Interop.Excel
                 Next
             End Set
         End Property
-        Private m_visible As Boolean
 
         Public ReadOnly Property Cells As Range
             Get
