@@ -31,6 +31,7 @@ Friend Module Program
             End While
             main = started
         End If
+        ' Mono's Control.Invoke can run the body on the calling thread; BeginInvoke does not.
         Dim failure As Exception = Nothing
         Dim done As New ManualResetEvent(False)
         main.BeginInvoke(Sub()
@@ -41,7 +42,7 @@ Friend Module Program
                              End Try
                              done.Set()
                          End Sub)
-        done.WaitOne()
+        If Not done.WaitOne(TimeSpan.FromMinutes(1)) Then Throw New TimeoutException("a window was left unanswered")
         If failure IsNot Nothing Then Throw New TargetInvocationException(failure)
     End Sub
 
