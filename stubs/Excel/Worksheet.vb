@@ -21,21 +21,25 @@ Namespace Global.Microsoft.Office.Interop.Excel
 
         Public ReadOnly Property Cells As Range
             Get
-                Return New Range(Me, Sheet.Range(1, 1, XLHelper.MaxRowNumber, XLHelper.MaxColumnNumber), RangeKind.Cells)
+                Return Whole(RangeKind.Cells)
             End Get
         End Property
 
         Public ReadOnly Property Rows As Range
             Get
-                Return New Range(Me, Sheet.Range(1, 1, XLHelper.MaxRowNumber, XLHelper.MaxColumnNumber), RangeKind.Rows)
+                Return Whole(RangeKind.Rows)
             End Get
         End Property
 
         Public ReadOnly Property Columns As Range
             Get
-                Return New Range(Me, Sheet.Range(1, 1, XLHelper.MaxRowNumber, XLHelper.MaxColumnNumber), RangeKind.Columns)
+                Return Whole(RangeKind.Columns)
             End Get
         End Property
+
+        Private Function Whole(kind As RangeKind) As Range
+            Return New Range(Me, Sheet.Range(1, 1, XLHelper.MaxRowNumber, XLHelper.MaxColumnNumber), kind)
+        End Function
 
     End Class
 
