@@ -3,9 +3,11 @@ Imports System.IO
 Public Class Export_form
     ''' <summary>
     ''' Closing is cancelled and the window hidden instead, so this instance and its table survive
-    ''' to be shown again.
+    ''' to be shown again. Shown as a dialog (pick random), the close goes on: that only hides a
+    ''' dialog, and lets the windows it disabled be enabled again.
     ''' </summary>
     Private Sub Form1_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
+        If Me.Modal Then Return
         ' Hides the form but doesn't close it
         e.Cancel = True
         Me.Hide()
@@ -84,7 +86,8 @@ Public Class Export_form
     End Sub
 
     Private Sub CloseToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles cmenu_e_close_form.Click
-        Me.Hide()
+        ' Not shown as a dialog, FormClosing cancels the close and hides the window.
+        Me.Close()
     End Sub
 
     Private Sub Dg2_KeyDown(sender As Object, e As KeyEventArgs) Handles dg2.KeyDown
@@ -96,6 +99,12 @@ Public Class Export_form
 
     Private Sub Export_form_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
+    End Sub
+
+    Private Sub Export_form_VisibleChanged(sender As Object, e As EventArgs) Handles Me.VisibleChanged
+        ' Under Mono, ShowDialog also disables this window when an earlier Show left it open and
+        ' hidden, and a disabled window can't be used or closed.
+        If Me.Modal And Me.Visible Then Me.Enabled = True
     End Sub
 
     Private Sub Cmenu_e_et_excel_Click(sender As Object, e As EventArgs) Handles cmenu_e_et_excel.Click

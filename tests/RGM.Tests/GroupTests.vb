@@ -72,13 +72,22 @@ Public Class GroupTests
                         Dim main = Program.Forms.Import_form
                         Dim picked As String() = Nothing
                         Program.Fill("Anna", "Bo", "Cato", "Dag")
+                        ' The export window as random groups leaves it once closed: shown, then hidden.
+                        Program.Forms.Export_form.Show()
+                        Program.Forms.Export_form.Close()
                         Program.Answer(Pick("2"), Sub(export)
+                                                      Assert.Same(Program.Forms.Export_form, export)
                                                       picked = Columns()(0)
                                                       export.Close()
                                                   End Sub)
                         main.menu_pick_random.PerformClick()
                         Assert.Equal(2, picked.Distinct().Count())
                         Assert.Subset(New HashSet(Of String)({"Anna", "Bo", "Cato", "Dag"}), New HashSet(Of String)(picked))
+                        ' Closing the pick window, by its title bar or its menu, enables the main window again.
+                        Assert.True(main.Enabled)
+                        Program.Answer(Pick("3"), Sub(export) DirectCast(export, RGM.Export_form).cmenu_e_close_form.PerformClick())
+                        main.cmenu_pick_random.PerformClick()
+                        Assert.True(main.Enabled)
                         Program.Answer(Pick("5"), Program.Click("OK"))
                         main.cmenu_pick_random.PerformClick()
                         Assert.Equal(If(RGM.My.Settings.setting_languege = 1, "Put tall mindre eller like antall skjemaet", "Put number less or like count form"), Program.Messages.Last())
