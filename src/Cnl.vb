@@ -16,10 +16,9 @@ Public Class Cnl
     Private Sub T2_KeyPress(sender As Object, e As KeyPressEventArgs) Handles t2.KeyPress
         If e.KeyChar <> ChrW(Keys.Back) Then
             If Char.IsNumber(e.KeyChar) = True Or e.KeyChar = ChrW(Keys.Enter) Then
-                ' Enter here submits at once through Out_cnl, without the x1 < x2 test in
-                ' OK_Button_Click.
+                ' Enter here submits as OK does, with its tests.
                 If e.KeyChar = ChrW(Keys.Enter) Then
-                    Out_cnl()
+                    OK_Button_Click(sender, e)
 
                 End If
             Else
@@ -34,9 +33,15 @@ Public Class Cnl
 
         ' t2 should be always bigger then t1
         Dim i_df As Int16
+        Dim x1, x2 As Int16
+        ' An empty box or a number beyond Int16 is refused as a typed letter is.
+        If Not Int16.TryParse(t1.Text, x1) Or Not Int16.TryParse(t2.Text, x2) Then
+            MessageBox.Show("Invalid Input! Numbers Only.", "Error Message", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Return
+        End If
         ' A negative difference means t2 exceeds t1, e.g. 5 - 10 = -5 passes; equal values are
         ' rejected.
-        i_df = Convert.ToInt16(t1.Text) - Convert.ToInt16(t2.Text)
+        i_df = x1 - x2
 
         If i_df >= 0 Then
             MsgBox("x2 should be greater than x1")
@@ -97,7 +102,7 @@ Public Class Cnl
     End Sub
 
     Private Sub Out_cnl()
-        ' Only the end number is capped; empty text makes Convert.ToInt16 throw.
+        ' Only the end number is capped. OK_Button_Click has checked that both boxes hold numbers.
         If Convert.ToInt16(t2.Text) > 2000 Then
             MsgBox("Not allow more 2000 ")
         Else
@@ -109,6 +114,8 @@ Public Class Cnl
             End If
             Gmem.cln_f = Convert.ToInt16(t1.Text)
             Gmem.cln_t = Convert.ToInt16(t2.Text)
+            ' OK tells Create_number_list to make the list; Cancel and the title bar leave it.
+            DialogResult = System.Windows.Forms.DialogResult.OK
             Me.Close()
         End If
     End Sub

@@ -412,7 +412,7 @@ Public Class Import_form
     Public Sub Create_number_list()
 
         Try
-            Cnl.ShowDialog()
+            If Cnl.ShowDialog() <> DialogResult.OK Then Exit Sub
 
             If cln_mode = 2 Then
 

@@ -60,25 +60,38 @@ Public Class ListTests
                     End Sub)
     End Sub
 
+    ''' <summary>
+    ''' Each refused input leaves the dialog open; Enter in the second box is tested as OK is, and
+    ''' Cancel leaves the list as it was.
+    ''' </summary>
     <Fact>
     Public Sub Numbers_list_refuses_x2_not_above_x1_and_more_than_2000()
         Program.Run(Sub()
                         Dim cnl = Program.Forms.Cnl
                         Dim stillOpen As New List(Of Boolean)
+                        Dim retry = Function(first As String, last As String, submit As Action) As Action(Of Form)
+                                        Return Sub(f)
+                                                   stillOpen.Add(cnl.Visible)
+                                                   cnl.t1.Text = first
+                                                   cnl.t2.Text = last
+                                                   submit()
+                                               End Sub
+                                    End Function
+                        Dim ok As Action = Sub() cnl.OK_Button.PerformClick()
+                        Program.Fill("Anna")
                         Program.Answer(Numbers("5", "5", True), Program.Click("OK"),
-                                       Sub(f)
-                                           stillOpen.Add(cnl.Visible)
-                                           cnl.t1.Text = "1"
-                                           cnl.t2.Text = "2001"
-                                           cnl.OK_Button.PerformClick()
-                                       End Sub, Program.Click("OK"),
+                                       retry("1", "2001", ok), Program.Click("OK"),
+                                       retry("6", "5", Sub() Program.Raise(cnl.t2, "OnKeyPress", New KeyPressEventArgs(ChrW(Keys.Enter)))), Program.Click("OK"),
+                                       retry("", "5", ok), Program.Click("OK"),
+                                       retry("1", "99999", ok), Program.Click("OK"),
                                        Sub(f)
                                            stillOpen.Add(cnl.Visible)
                                            cnl.Cancel_Button.PerformClick()
                                        End Sub)
                         Program.Forms.Import_form.menu_cnl.PerformClick()
-                        Assert.Equal({"x2 should be greater than x1", "Not allow more 2000 "}, Program.Messages.Skip(Program.Messages.Count - 2))
-                        Assert.Equal({True, True}, stillOpen)
+                        Assert.Equal({"x2 should be greater than x1", "Not allow more 2000 ", "x2 should be greater than x1", "Invalid Input! Numbers Only.", "Invalid Input! Numbers Only."}, Program.Messages.Skip(Program.Messages.Count - 5))
+                        Assert.Equal({True, True, True, True, True}, stillOpen)
+                        Assert.Equal({"Anna"}, Names())
                     End Sub)
     End Sub
 
