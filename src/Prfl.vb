@@ -8,8 +8,12 @@ Public Class Prfl
         End If
     End Sub
     Private Sub OK_Button_Click(ByVal sender As Object, ByVal e As EventArgs) Handles OK_Button.Click
+        ' An empty box or a number too large to read is refused, and the dialog stays open.
+        If Not Integer.TryParse(t1.Text, t_pick) Then
+            MessageBox.Show("Invalid Input! Numbers Only.", "Error Message", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Return
+        End If
         result = 2
-        t_pick = Convert.ToInt16(t1.Text)
         t1.Text = ""
         Me.Close()
     End Sub
