@@ -281,9 +281,9 @@ Module data_RGM
             Export_form.dg2.Rows.Clear()
 
             For i = 0 To Import_form.dg1.RowCount - 1
-                ' An empty cell yields Nothing here, and item.Length then throws. One such cell
-                ' aborts the whole run through the Catch before any output row is written.
-                item = CType(Import_form.dg1.Rows(i).Cells(0).Value, String)
+                ' An empty cell (Nothing, or DBNull from a blank Excel cell or a cleared edit)
+                ' gives "", which the shuffle below drops.
+                item = Convert.ToString(Import_form.dg1.Rows(i).Cells(0).Value)
 
                 member_list.Add(item)
 
@@ -968,10 +968,10 @@ Module data_RGM
         Try
             Export_form.dg2.Rows.Clear()
 
-            ' Same rules as Generate_random_list: a name cell holding Nothing aborts the run via
-            ' the Catch, and the Short index caps dg1 at 32767 rows.
+            ' Same rules as Generate_random_list: an empty name cell gives "", and the Short
+            ' index caps dg1 at 32767 rows.
             For i = 0 To Import_form.dg1.RowCount - 1
-                item = CType(Import_form.dg1.Rows(i).Cells(0).Value, String)
+                item = Convert.ToString(Import_form.dg1.Rows(i).Cells(0).Value)
 
                 member_list.Add(item)
 

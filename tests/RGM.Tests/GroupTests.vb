@@ -24,14 +24,14 @@ Public Class GroupTests
 
     ''' <summary>
     ''' Seven names in groups of three members: each column takes its slice of the shuffle, the
-    ''' remainder lands in the last column, and the empty name is dropped.
+    ''' remainder lands in the last column, and the empty names ("" and a blank cell) are dropped.
     ''' </summary>
     <Fact>
     Public Sub Random_groups_shows_the_shuffled_names_in_groups()
         Program.Run(Sub()
                         Dim main = Program.Forms.Import_form
                         Dim names = {"Anna", "Bo", "Cato", "Dag", "Eva", "Finn", "Gro"}
-                        Program.Fill("Anna", "Bo", "", "Cato", "Dag", "Eva", "Finn", "Gro")
+                        Program.Fill("Anna", "Bo", "", "Cato", Nothing, "Dag", "Eva", "Finn", "Gro")
                         main.menu_cg_cbox.SelectedIndex = 2
                         main.menu_grg.PerformClick()
                         Dim export = Program.Forms.Export_form
@@ -44,12 +44,14 @@ Public Class GroupTests
                     End Sub)
     End Sub
 
-    ''' <summary>Eight names in three groups: the remainder lands in the last two groups.</summary>
+    ''' <summary>
+    ''' Eight names and a blank cell in three groups: the remainder lands in the last two groups.
+    ''' </summary>
     <Fact>
     Public Sub Random_members_shows_the_groups_as_columns()
         Program.Run(Sub()
                         Dim main = Program.Forms.Import_form
-                        Program.Fill("Anna", "Bo", "Cato", "Dag", "Eva", "Finn", "Gro", "Hans")
+                        Program.Fill("Anna", "Bo", "Cato", Nothing, "Dag", "Eva", "Finn", "Gro", "Hans")
                         main.menu_cg_cbox.SelectedIndex = 2
                         main.menu_grm.PerformClick()
                         Dim export = Program.Forms.Export_form
