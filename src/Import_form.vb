@@ -1063,9 +1063,9 @@ Public Class Import_form
             txt_msg1 = "Range (" & My.Settings.Setting_min.ToString & "," & My.Settings.Setting_max.ToString & ")"
         End If
 
-        ' Random.Next excludes the upper bound, so with min 1 and max 10 the value is 1 to 9.
-        ' Equal bounds return min, and a min above max throws ArgumentOutOfRangeException.
-        value = r.Next(My.Settings.Setting_min, My.Settings.Setting_max)
+        ' Random.Next excludes the upper bound, so 1 is added: with min 1 and max 10 the value is
+        ' 1 to 10. A min above max is taken as the same range the other way round.
+        value = r.Next(Math.Min(My.Settings.Setting_min, My.Settings.Setting_max), Math.Max(My.Settings.Setting_min, My.Settings.Setting_max) + 1)
 
         ' Grn_form is the default instance, so repeated calls refresh the labels of one window
         ' instead of opening a new one each time.

@@ -926,11 +926,9 @@ Module data_RGM
         If My.Settings.setting_languege = English_L Then
             Des1 = "Range (" + My.Settings.Setting_min.ToString + "," + My.Settings.Setting_max.ToString + ")"
         End If
-        ' Random.Next excludes its upper bound. With min 1 and max 10 the result is 1 to 9, so the
-        ' max shown in the range label is never drawn. When min equals max it returns min. When
-        ' min is greater than max it throws ArgumentOutOfRangeException, which is not caught here
-        ' and reaches the caller.
-        r = rand.Next(My.Settings.Setting_min, My.Settings.Setting_max)
+        ' Random.Next excludes its upper bound, so 1 is added: with min 1 and max 10 the result is
+        ' 1 to 10. A min above max is taken as the same range the other way round.
+        r = rand.Next(Math.Min(My.Settings.Setting_min, My.Settings.Setting_max), Math.Max(My.Settings.Setting_min, My.Settings.Setting_max) + 1)
 
         Grn_form.l_des.Text = "Random : "
         Grn_form.l_msg1.Text = r.ToString

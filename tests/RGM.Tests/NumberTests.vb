@@ -9,16 +9,28 @@ Public Class NumberTests
                         Try
                             settings.Setting_min = 5
                             settings.Setting_max = 6
-                            Program.Forms.Import_form.menu_grn.PerformClick()
+                            Dim drawn As New HashSet(Of String)
                             Dim grn = Program.Forms.Grn_form
+                            ' Both ends of the range are drawn, in the menu and by F1.
+                            For i = 1 To 40
+                                Program.Forms.Import_form.menu_grn.PerformClick()
+                                drawn.Add(grn.l_msg1.Text)
+                            Next
                             Assert.True(grn.Visible)
-                            Assert.Equal("5", grn.l_msg1.Text)
+                            Assert.Equal({"5", "6"}, drawn.OrderBy(Function(v) v))
                             Assert.EndsWith("(5,6)", grn.l_range.Text)
-                            settings.Setting_min = 7
-                            settings.Setting_max = 8
-                            Program.Raise(grn, "OnKeyDown", New KeyEventArgs(Keys.F1))
-                            Assert.Equal("7", grn.l_msg1.Text)
-                            Assert.EndsWith("(7,8)", grn.l_range.Text)
+                            ' A min above the max draws from the same range the other way round.
+                            settings.Setting_min = 8
+                            settings.Setting_max = 7
+                            drawn.Clear()
+                            For i = 1 To 40
+                                Program.Raise(grn, "OnKeyDown", New KeyEventArgs(Keys.F1))
+                                drawn.Add(grn.l_msg1.Text)
+                            Next
+                            Assert.Equal({"7", "8"}, drawn.OrderBy(Function(v) v))
+                            Assert.EndsWith("(8,7)", grn.l_range.Text)
+                            Program.Forms.Import_form.menu_grn.PerformClick()
+                            Assert.Contains(grn.l_msg1.Text, drawn)
                             grn.Close()
                         Finally
                             settings.Setting_min = min
