@@ -112,8 +112,8 @@ Public Class Import_form
 
 
     ''' <summary>
-    ''' This fills the list from the first worksheet of an .xlsx file, reading column A, or from a
-    ''' .txt file with one name per line. A cancelled dialog leaves the list unchanged.
+    ''' This fills the list from the first worksheet of an .xlsx or .xls file, reading column A, or
+    ''' from a .txt file with one name per line. A cancelled dialog leaves the list unchanged.
     ''' </summary>
     Public Sub Import_file()
 
@@ -138,9 +138,9 @@ Public Class Import_form
                 Dim fileName As String = opfd.FileName
 
 
-                ext = Path.GetExtension(fileName)
+                ext = LCase(Path.GetExtension(fileName))
 
-                If ext = ".xlsx" Then
+                If ext = ".xlsx" Or ext = ".xls" Then
 
                     xWB = DirectCast(GetObject(fileName), Microsoft.Office.Interop.Excel.Workbook)
 

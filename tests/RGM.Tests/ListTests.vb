@@ -15,6 +15,12 @@ Public Class ListTests
                         Program.Forms.Import_form.cmenu_if.PerformClick()
                         Assert.Equal({"Anna", "Bo", "", "Cato"}, Names())
                         Assert.EndsWith(": 4", Program.Forms.Import_form.l_c.Text)
+                        ' The extension's case doesn't matter.
+                        Dim upper = Path.Combine(Path.GetTempPath(), "RGM-UPPER.TXT")
+                        IO.File.WriteAllLines(upper, {"Dag"})
+                        Program.Answer(Program.Choose(upper, "Open"))
+                        Program.Forms.Import_form.cmenu_if.PerformClick()
+                        Assert.Equal({"Dag"}, Names())
                     End Sub)
     End Sub
 
