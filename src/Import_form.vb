@@ -246,7 +246,7 @@ Public Class Import_form
     End Function
     ''' <summary>
     ''' Removes the selected rows from dtable and rebuilds the grid. It relies on grid row i being
-    ''' dtable row i, which Refresh_DG keeps true.
+    ''' dtable row i, which Refresh_DG and Dg1_Changed keep true.
     ''' </summary>
     Public Sub Delete_multi()
 
@@ -332,6 +332,15 @@ Public Class Import_form
             dg1.Rows(i).HeaderCell.Value = (i + 1).ToString
         Next
 
+    End Sub
+    ''' <summary>
+    ''' A cell edit or a sort by the column header changes only the grid, so the grid is copied
+    ''' back into dtable: an edit then survives the next rebuild, and grid row i stays dtable row i.
+    ''' </summary>
+    Private Sub Dg1_Changed(sender As Object, e As EventArgs) Handles dg1.CellEndEdit, dg1.Sorted
+        For i = 0 To dg1.RowCount - 1
+            dtable.Rows(i)(0) = dg1.Rows(i).Cells(0).Value
+        Next
     End Sub
     Private Sub GenerateRandomGrupeToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles cmenu_grg.Click
         Generate_random_list()

@@ -117,6 +117,13 @@ Public Class ListTests
                         Program.Answer(Program.Click("No"))
                         main.cmenu_delete.PerformClick()
                         Assert.Equal({"Anna", "Cato", "Eva"}, Names())
+                        ' After a sort by the column header, the selected row is the one removed.
+                        main.dg1.Sort(main.dg1.Columns(0), ComponentModel.ListSortDirection.Descending)
+                        main.dg1.ClearSelection()
+                        main.dg1.Rows(0).Selected = True
+                        Program.Answer(Program.Click("Yes"))
+                        main.menu_delete.PerformClick()
+                        Assert.Equal({"Cato", "Anna"}, Names())
                     End Sub)
     End Sub
 
@@ -148,6 +155,17 @@ Public Class ListTests
                         Assert.Equal(locked, RGM.My.Settings.setting_lock_edit)
                         Assert.Equal(locked, main.dg1.ReadOnly)
                         Assert.Equal(locked, main.menu_s_lef.Checked)
+                        ' An edit in the unlocked grid stays when the list is rebuilt.
+                        If locked Then main.menu_s_lef.PerformClick()
+                        Program.Fill("Anna", "Bo")
+                        main.dg1.CurrentCell = main.dg1.Rows(1).Cells(0)
+                        main.dg1.BeginEdit(True)
+                        main.dg1.EditingControl.Text = "Bob"
+                        main.dg1.EndEdit()
+                        Program.Answer(Program.Enter("Cato"))
+                        main.menu_add.PerformClick()
+                        Assert.Equal({"Anna", "Bob", "Cato"}, Names())
+                        If locked Then main.menu_s_lef.PerformClick()
                     End Sub)
     End Sub
 
