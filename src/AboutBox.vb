@@ -11,6 +11,7 @@ Public NotInheritable Class AboutBox
             ' Without a Title attribute, this falls back to the assembly name minus its extension.
             applicationTitle = System.IO.Path.GetFileNameWithoutExtension(My.Application.Info.AssemblyName)
         End If
+        Me.Text = String.Format("About {0}", applicationTitle)
 
     End Sub
     Private Sub OKButton_Click(sender As Object, e As EventArgs)
