@@ -2,12 +2,13 @@ Imports System.IO
 
 Public Class Export_form
     ''' <summary>
-    ''' Closing is cancelled and the window hidden instead, so this instance and its table survive
-    ''' to be shown again. Shown as a dialog (pick random), the close goes on: that only hides a
-    ''' dialog, and lets the windows it disabled be enabled again.
+    ''' The user's close is cancelled and the window hidden instead, so this instance and its table
+    ''' survive to be shown again. Shown as a dialog (pick random), the close goes on: that only
+    ''' hides a dialog, and lets the windows it disabled be enabled again. A close for the program's
+    ''' exit or Windows shutting down goes on too.
     ''' </summary>
     Private Sub Form1_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
-        If Me.Modal Then Return
+        If Me.Modal Or e.CloseReason <> CloseReason.UserClosing Then Return
         ' Hides the form but doesn't close it
         e.Cancel = True
         Me.Hide()
