@@ -51,7 +51,7 @@ Public Class Export_form
 
             ' The search only runs when result is 2 after the dialog returns.
             If result = 2 Then
-                If result2 IsNot "" Then
+                If result2 <> "" Then
                     dg2.ClearSelection()
                     Dim res_f2 As Boolean = False
                     ' The scan runs column by column and keeps going after a hit, so with several
