@@ -627,7 +627,7 @@ Public Class Import_form
         End If
         menu_count_group.Text = txt & " (" & (count_teaam + 1).ToString & ")"
         cmenu_cg_cbox.SelectedIndex = (count_teaam)
-        cmenu_cg_cbox.Text = txt & " (" & (count_teaam + 1).ToString() & ")"
+        cmenu_count_group.Text = txt & " (" & (count_teaam + 1).ToString() & ")"
     End Sub
     Private Sub ToolStripComboBox1_selected(sender As Object, e As EventArgs) Handles menu_cg_cbox.SelectedIndexChanged
         Dim txt As String = ""
@@ -642,7 +642,7 @@ Public Class Import_form
         End If
         menu_count_group.Text = txt & "(" & (count_teaam + 1).ToString & ")"
         cmenu_cg_cbox.SelectedIndex = (count_teaam)
-        cmenu_cg_cbox.Text = txt & " (" & (count_teaam + 1).ToString & ")"
+        cmenu_count_group.Text = txt & " (" & (count_teaam + 1).ToString & ")"
     End Sub
 
     Private Sub Menu_ItemClicked(sender As Object, e As ToolStripItemClickedEventArgs) Handles menustrip.ItemClicked
