@@ -853,7 +853,8 @@ Public Class Import_form
 
                         ' This draws without replacement. Each pass removes the drawn item, so
                         ' list_p ends as a random order of the non-empty names. With 4 names and
-                        ' t_pick 2, the first two of that order are shown.
+                        ' t_pick 2, the first two of that order are shown. Blank entries are not
+                        ' drawn, so fewer than t_pick names can be left to show.
                         While list.Count > 0
 
                             ' The upper bound of Random.Next is exclusive, so d ranges from 0 to
@@ -878,7 +879,7 @@ Public Class Import_form
                         Export_form.dg2.ColumnCount = 1
                         Export_form.dg2.Columns(0).Name = " List "
 
-                        For r = 0 To t_pick - 1
+                        For r = 0 To Math.Min(t_pick, list_p.Count) - 1
 
                             Export_form.dg2.Rows.Add(list_p(r).ToString)
                             ' Row headers read " 1", " 2" and so on, giving the order in which
@@ -888,6 +889,8 @@ Public Class Import_form
 
                         Next
 
+                        ' A window left open by Show can't be shown as a dialog.
+                        Export_form.Hide()
                         Export_form.ShowDialog()
 
 
