@@ -26,7 +26,7 @@ Public Class Add_
 
     End Sub
 
-    Private Sub Add__Load(sender As Object, e As EventArgs) Handles MyBase.Activated
+    Private Sub Add__Activated(sender As Object, e As EventArgs) Handles MyBase.Activated
 
         t1.Select()
         ' Activated fires on every refocus, so result stays 0 while open; OK sets 2, cancel sets
@@ -36,7 +36,7 @@ Public Class Add_
 
     End Sub
 
-    Private Sub Add__Load_1(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub Add__Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
     End Sub
 End Class

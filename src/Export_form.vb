@@ -7,7 +7,7 @@ Public Class Export_form
     ''' hides a dialog, and lets the windows it disabled be enabled again. A close for the program's
     ''' exit or Windows shutting down goes on too.
     ''' </summary>
-    Private Sub Form1_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub Export_form_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         If Me.Modal Or e.CloseReason <> CloseReason.UserClosing Then Return
         ' Hides the form but doesn't close it
         e.Cancel = True
@@ -207,7 +207,7 @@ Public Class Export_form
 
     End Sub
 
-    Private Sub Cmenu_grm_Click(sender As Object, e As EventArgs) Handles cmenu_e_grm.Click
+    Private Sub Cmenu_e_grm_Click(sender As Object, e As EventArgs) Handles cmenu_e_grm.Click
         Dim message As String = ""
         If My.Settings.setting_languege = 1 Then message = "Vil du skape på nytt?"
         If My.Settings.setting_languege = 2 Then message = "Do you want make new random members?"

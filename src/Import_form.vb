@@ -502,7 +502,7 @@ Public Class Import_form
     ''' The two count boxes mirror each other. SelectedIndexChanged fires only when the index
     ''' actually changes, so the echo from the other box stops after one round.
     ''' </summary>
-    Private Sub CountGoupToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles cmenu_cg_cbox.SelectedIndexChanged
+    Private Sub Cmenu_cg_cbox_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmenu_cg_cbox.SelectedIndexChanged
         Dim txt As String = ""
 
         count_teaam = cmenu_cg_cbox.SelectedIndex()
@@ -614,7 +614,7 @@ Public Class Import_form
         End If
         l_c.Text = txt & dg1.RowCount.ToString
     End Sub
-    Private Sub ToolStripComboBox1_Click(sender As Object, e As EventArgs) Handles menu_cg_cbox.Click
+    Private Sub Menu_cg_cbox_Click(sender As Object, e As EventArgs) Handles menu_cg_cbox.Click
         Dim txt As String = ""
 
         count_teaam = menu_cg_cbox.SelectedIndex()
@@ -629,7 +629,7 @@ Public Class Import_form
         cmenu_cg_cbox.SelectedIndex = (count_teaam)
         cmenu_count_group.Text = txt & " (" & (count_teaam + 1).ToString() & ")"
     End Sub
-    Private Sub ToolStripComboBox1_selected(sender As Object, e As EventArgs) Handles menu_cg_cbox.SelectedIndexChanged
+    Private Sub Menu_cg_cbox_SelectedIndexChanged(sender As Object, e As EventArgs) Handles menu_cg_cbox.SelectedIndexChanged
         Dim txt As String = ""
 
         count_teaam = menu_cg_cbox.SelectedIndex()
@@ -751,7 +751,7 @@ Public Class Import_form
     ''' Bound to KeyDown, so a shortcut fires on the press: Ctrl+W adds, Ctrl+D deletes, Ctrl+S
     ''' searches, F3 opens help, and F1 draws a number.
     ''' </summary>
-    Private Sub Dg1_KeyUp(sender As Object, e As KeyEventArgs) Handles dg1.KeyDown
+    Private Sub Dg1_KeyDown(sender As Object, e As KeyEventArgs) Handles dg1.KeyDown
         If My.Computer.Keyboard.CtrlKeyDown And e.KeyCode = Keys.W Then
             Add_data()
         End If
