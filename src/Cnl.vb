@@ -32,7 +32,7 @@ Public Class Cnl
     Private Sub OK_Button_Click(sender As Object, e As EventArgs) Handles OK_Button.Click
 
         ' t2 should be always bigger then t1
-        Dim i_df As Int16
+        Dim difference As Int16
         Dim x1, x2 As Int16
         ' An empty box or a number beyond Int16 is refused as a typed letter is.
         If Not Int16.TryParse(t1.Text, x1) Or Not Int16.TryParse(t2.Text, x2) Then
@@ -41,9 +41,9 @@ Public Class Cnl
         End If
         ' A negative difference means t2 exceeds t1, e.g. 5 - 10 = -5 passes; equal values are
         ' rejected.
-        i_df = x1 - x2
+        difference = x1 - x2
 
-        If i_df >= 0 Then
+        If difference >= 0 Then
             MsgBox("x2 should be greater than x1")
         Else
             Out_cnl()
@@ -63,41 +63,41 @@ Public Class Cnl
 
     Private Sub Cnl_Activated(sender As Object, e As EventArgs) Handles MyBase.Activated
         ' langueage enternational block start ---------------------
-        Dim t1 As String = ""
-        Dim t2 As String = ""
-        Dim rb1 As String = ""
-        Dim rb2 As String = ""
+        Dim l1_text As String = ""
+        Dim l2_text As String = ""
+        Dim rb_c_text As String = ""
+        Dim rb_new_text As String = ""
         ' Activated fires on each focus, so labels follow a changed setting; values other than 1
         ' or 2 leave them blank.
         If My.Settings.setting_languege = 1 Then
-            t1 = "fra"
+            l1_text = "fra"
         End If
         If My.Settings.setting_languege = 1 Then
-            rb2 = "Skap en ny list"
+            rb_new_text = "Skap en ny list"
         End If
         If My.Settings.setting_languege = 1 Then
-            t2 = "til"
+            l2_text = "til"
         End If
         If My.Settings.setting_languege = 1 Then
-            rb1 = "Legg til Import list"
+            rb_c_text = "Legg til Import list"
         End If
         If My.Settings.setting_languege = 2 Then
-            t1 = "from"
+            l1_text = "from"
         End If
         If My.Settings.setting_languege = 2 Then
-            rb2 = "Create new list"
+            rb_new_text = "Create new list"
         End If
         If My.Settings.setting_languege = 2 Then
-            rb1 = "Add to the current Import list"
+            rb_c_text = "Add to the current Import list"
         End If
 
         If My.Settings.setting_languege = 2 Then
-            t2 = "to"
+            l2_text = "to"
         End If
-        l1.Text = t1
-        l2.Text = t2
-        rb_new.Text = rb2
-        rb_c.Text = rb1
+        l1.Text = l1_text
+        l2.Text = l2_text
+        rb_new.Text = rb_new_text
+        rb_c.Text = rb_c_text
         ' langueage enternational block end  ---------------------
     End Sub
 

@@ -34,45 +34,45 @@ Public Class Export_form
     End Sub
 
     Sub Search_export()
-        Dim result2 As String = Nothing
-        Dim result3 As String = Nothing
-        Dim great As String = Nothing
-        If My.Settings.setting_languege = 1 Then great = "Søk"
-        If My.Settings.setting_languege = 2 Then great = "Search"
-        If My.Settings.setting_languege = 1 Then result3 = "Ingen data funnet"
-        If My.Settings.setting_languege = 2 Then result3 = "No data found"
+        Dim txtSearch As String = Nothing
+        Dim txtFound As String = Nothing
+        Dim txt As String = Nothing
+        If My.Settings.setting_languege = 1 Then txt = "Søk"
+        If My.Settings.setting_languege = 2 Then txt = "Search"
+        If My.Settings.setting_languege = 1 Then txtFound = "Ingen data funnet"
+        If My.Settings.setting_languege = 2 Then txtFound = "No data found"
         Try
-            Dim search_count2 As Integer
-            Dim search_count3 As Integer
+            Dim rowNumFound As Integer
+            Dim colNumFound As Integer
 
-            Add_.l1.Text = great
+            Add_.l1.Text = txt
             Add_.ShowDialog()
-            result2 = t_search
+            txtSearch = t_search
 
             ' The search only runs when result is 2 after the dialog returns.
             If result = 2 Then
-                If result2 <> "" Then
+                If txtSearch <> "" Then
                     dg2.ClearSelection()
-                    Dim res_f2 As Boolean = False
+                    Dim isFound As Boolean = False
                     ' The scan runs column by column and keeps going after a hit, so with several
                     ' matches the one found last is selected.
                     For i = 0 To dg2.ColumnCount - 1
                         For n = 0 To dg2.Rows.Count - 1
                             ' Names are matched whole and without regard to case.
                             Dim cellValue As String = LCase(dg2.Rows(n).Cells(i).Value)
-                            If cellValue = LCase(result2) Then
-                                res_f2 = True
-                                search_count2 = n
-                                search_count3 = i
+                            If cellValue = LCase(txtSearch) Then
+                                isFound = True
+                                rowNumFound = n
+                                colNumFound = i
                             End If
                         Next
                     Next
-                    If res_f2 = True Then
-                        dg2.Rows(search_count2).Selected = True
+                    If isFound = True Then
+                        dg2.Rows(rowNumFound).Selected = True
                         ' Setting CurrentCell also scrolls the grid to the match.
-                        dg2.CurrentCell = dg2.Rows(search_count2).Cells(search_count3)
+                        dg2.CurrentCell = dg2.Rows(rowNumFound).Cells(colNumFound)
                     Else
-                        MsgBox(result3, MsgBoxStyle.Information)
+                        MsgBox(txtFound, MsgBoxStyle.Information)
                     End If
                 End If
             End If
@@ -118,85 +118,85 @@ Public Class Export_form
 
     Sub Export_txt()
         Dim SaveFileDialog As New SaveFileDialog()
-        Dim [When] As DateTime = DateTime.Now
-        Dim space2 As String = Nothing
-        Dim space3 As String = Nothing
-        Dim rgcount As Integer = dg2.RowCount + 1
-        Dim fileData(dg2.ColumnCount + 1, rgcount) As String
-        Dim rows3 As String = Nothing
-        Dim datexx As String = Nothing
+        Dim created As DateTime = DateTime.Now
+        Dim header As String = Nothing
+        Dim rowLabel As String = Nothing
+        Dim rowCount As Integer = dg2.RowCount + 1
+        Dim fileData(dg2.ColumnCount + 1, rowCount) As String
+        Dim rowCells As String = Nothing
+        Dim createdText As String = Nothing
         ' The date is written as day.month.year   hour:minute:second, each part at least two
         ' digits.
-        datexx = ([When].Day.ToString("D2") + "." + [When].Month.ToString("D2") + "." + [When].Year.ToString("D2") + "   " + [When].Hour.ToString("D2") + ":" + [When].Minute.ToString("D2") + ":" + [When].Second.ToString("D2"))
+        createdText = (created.Day.ToString("D2") + "." + created.Month.ToString("D2") + "." + created.Year.ToString("D2") + "   " + created.Hour.ToString("D2") + ":" + created.Minute.ToString("D2") + ":" + created.Second.ToString("D2"))
         SaveFileDialog.InitialDirectory = My.Computer.FileSystem.SpecialDirectories.MyDocuments
         SaveFileDialog.Filter = "text files (.txt)|*.txt"
         Try
             If SaveFileDialog.ShowDialog(Me) = System.Windows.Forms.DialogResult.OK Then
                 Dim FileName As String = SaveFileDialog.FileName
                 Dim write As New StreamWriter(FileName)
-                Dim nn As Integer
-                Dim nx As Integer
+                Dim row As Integer
+                Dim column As Integer
                 Dim difference As Integer
                 ' fileData is indexed (column, row), the same order as dg2.Item.
-                For nn = 0 To dg2.RowCount - 1
-                    For nx = 0 To dg2.ColumnCount - 1
-                        fileData(nx, nn) = dg2.Item(nx, nn).Value
+                For row = 0 To dg2.RowCount - 1
+                    For column = 0 To dg2.ColumnCount - 1
+                        fileData(column, row) = dg2.Item(column, row).Value
                     Next
                 Next
                 write.Write("##########################################################################" + vbNewLine)
                 write.Write("##" + Space(5) + "Random groups maker" + Space(46) + "##" + vbNewLine)
                 write.Write("##" + Space(5) + "Version 1.2.9" + Space(52) + "##" + vbNewLine)
-                write.Write("##" + Space(5) + "Date created: " + datexx + Space(30) + "##" + vbNewLine)
+                write.Write("##" + Space(5) + "Date created: " + createdText + Space(30) + "##" + vbNewLine)
                 write.Write("##" + Space(5) + "License: Free, GNU see at http://www.gnu.org/licenses" + Space(12) + "##" + vbNewLine)
                 write.Write("##########################################################################" + vbNewLine + vbNewLine)
                 If dg2.RowCount >= 9 Then
-                    space2 = Space(10)
+                    header = Space(10)
                 Else
-                    space2 = Space(10)
+                    header = Space(10)
                 End If
-                For rowss = 0 To dg2.ColumnCount - 1
+                For column = 0 To dg2.ColumnCount - 1
                     If l_a > 8 Then
                         ' "Group" plus one digit is 6 characters, so l_a - 6 pads the header
                         ' toward the cell width, e.g. l_a = 10 gives 4 spaces.
                         difference = l_a - 6
-                        space2 = space2 + "| Group" + (rowss + 1).ToString() + Space(difference) + "| "
+                        header = header + "| Group" + (column + 1).ToString() + Space(difference) + "| "
                     Else
                         difference = l_a - 6
                         difference = Math.Abs(difference)
-                        space2 = space2 + "| Group" + (rowss + 1).ToString() + Space(difference) + "| "
+                        header = header + "| Group" + (column + 1).ToString() + Space(difference) + "| "
                     End If
                 Next
-                write.Write(space2)
-                For n3 = 0 To dg2.RowCount - 1
-                    For n4 = 0 To dg2.ColumnCount - 1
+                write.Write(header)
+                For row = 0 To dg2.RowCount - 1
+                    For column = 0 To dg2.ColumnCount - 1
                         ' An empty or missing cell is written as l_a spaces so the column keeps
                         ' its width.
-                        If String.IsNullOrEmpty(fileData(n4, n3)) Then
+                        If String.IsNullOrEmpty(fileData(column, row)) Then
                             difference = l_a
-                            rows3 &= " | " + fileData(n4, n3) + Space(difference) + " |"
+                            rowCells &= " | " + fileData(column, row) + Space(difference) + " |"
                         Else
                             ' Cells are padded to width l_a, e.g. l_a = 10 and "Anna" gives 6
                             ' spaces; values at least l_a long are written with no padding.
-                            If l_a > fileData(n4, n3).Length Then
-                                difference = l_a - fileData(n4, n3).Length
-                                rows3 &= " | " + fileData(n4, n3) + Space(difference) + " |"
+                            If l_a > fileData(column, row).Length Then
+                                difference = l_a - fileData(column, row).Length
+                                rowCells &= " | " + fileData(column, row) + Space(difference) + " |"
                             Else
-                                rows3 &= " | " + fileData(n4, n3) + " |"
+                                rowCells &= " | " + fileData(column, row) + " |"
                             End If
                         End If
                         ' Rows up to 9 get an extra space so one- and two-digit labels are both 10
                         ' characters wide ("Member 1  " and "Member 10 "), the same as the
                         ' 10-space indent before the group headers.
-                        If n3 > 8 Then
-                            space3 = "Member " + (n3 + 1).ToString() + " "
+                        If row > 8 Then
+                            rowLabel = "Member " + (row + 1).ToString() + " "
                         Else
-                            space3 = "Member " + (n3 + 1).ToString() + Space(1) + " "
+                            rowLabel = "Member " + (row + 1).ToString() + Space(1) + " "
                         End If
                     Next
-                    write.Write(vbNewLine + space3 + rows3)
-                    ' rows3 collects one table row, so it is cleared before the next one starts.
-                    rows3 = String.Empty
-                    space3 = String.Empty
+                    write.Write(vbNewLine + rowLabel + rowCells)
+                    ' rowCells collects one table row, so it is cleared before the next one starts.
+                    rowCells = String.Empty
+                    rowLabel = String.Empty
                 Next
                 write.Close()
             End If

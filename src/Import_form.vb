@@ -122,7 +122,7 @@ Public Class Import_form
             Dim xWB As Microsoft.Office.Interop.Excel.Workbook = Nothing
             Dim xWS As Microsoft.Office.Interop.Excel.Worksheet = New Microsoft.Office.Interop.Excel.Worksheet()
 
-            Dim dosen() As String
+            Dim lines() As String
             Dim list As ArrayList = New ArrayList()
             Dim ext As String = Nothing
 
@@ -188,10 +188,10 @@ Public Class Import_form
                 If ext = ".txt" Then
 
                     ' Every line becomes one entry, including blank lines.
-                    dosen = File.ReadAllLines(fileName)
+                    lines = File.ReadAllLines(fileName)
 
-                    For i = 0 To dosen.GetUpperBound(0)
-                        list.Add(dosen(i))
+                    For i = 0 To lines.GetUpperBound(0)
+                        list.Add(lines(i))
                     Next
 
 
@@ -352,38 +352,38 @@ Public Class Import_form
     Public Sub Add_data()
 
 
-        Dim strAVdelstland As String = ""
-        Dim txtUtdelstland As String = ""
+        Dim txt As String = ""
+        Dim txtAdd As String = ""
 
         If My.Settings.setting_languege = Norwegian_L Then
-            strAVdelstland = "Legg til list"
+            txt = "Legg til list"
         End If
         If My.Settings.setting_languege = English_L Then
-            strAVdelstland = "Add to list"
+            txt = "Add to list"
         End If
 
         Try
-            Add_.l1.Text = strAVdelstland
+            Add_.l1.Text = txt
 
             Add_.ShowDialog()
 
-            txtUtdelstland = t_add
+            txtAdd = t_add
             ' t_add is cleared after reading, so a later cancelled dialog cannot add the previous
             ' text again.
             t_add = String.Empty
 
             ' Empty input adds nothing and leaves the grid as it is.
-            If Not String.IsNullOrEmpty(txtUtdelstland) Then
+            If Not String.IsNullOrEmpty(txtAdd) Then
                 If dtable.Columns.Count = 0 Then
 
                     dtable.Columns.Add("Name", GetType(String))
 
                 End If
 
-                dtable.Rows.Add(txtUtdelstland)
+                dtable.Rows.Add(txtAdd)
 
 
-                If Not String.IsNullOrEmpty(txtUtdelstland) Then
+                If Not String.IsNullOrEmpty(txtAdd) Then
 
                     If dg1.ColumnCount = 0 Then
 
@@ -861,12 +861,12 @@ Public Class Import_form
                             ' list.Count - 1.
                             d = rng.Next(0, list.Count)
 
-                            Dim findx = list(d)
+                            Dim drawn = list(d)
 
                             list.RemoveAt(d)
 
-                            If findx <> "" Then
-                                list_p.Add(findx)
+                            If drawn <> "" Then
+                                list_p.Add(drawn)
                             End If
 
                         End While

@@ -809,24 +809,24 @@ Module data_RGM
     Public Sub Export_excel()
         Dim excelApp As Microsoft.Office.Interop.Excel.Application
         Dim excelSheet As Microsoft.Office.Interop.Excel.Worksheet
-        Dim ShetColumns As String = Nothing
-        Dim ShetRows As String = Nothing
+        Dim rowLabel As String = Nothing
+        Dim columnLabel As String = Nothing
         Try
-            ' ShetColumns holds the text written down column A for each dg2 row, and ShetRows
+            ' rowLabel holds the text written down column A for each dg2 row, and columnLabel
             ' holds the text written across row 1 for each dg2 column. If last_Gmode is neither 1
             ' nor 2, both stay Nothing and the labels are bare numbers, because Nothing + string
             ' gives the string.
             If last_Gmode = 2 Then
-                ShetRows = "Member "
+                columnLabel = "Member "
             End If
             If last_Gmode = 2 Then
-                ShetColumns = "Group "
+                rowLabel = "Group "
             End If
             If last_Gmode = 1 Then
-                ShetRows = "Group "
+                columnLabel = "Group "
             End If
             If last_Gmode = 1 Then
-                ShetColumns = "Member "
+                rowLabel = "Member "
             End If
             excelApp = New Microsoft.Office.Interop.Excel.Application
             ' This relies on the new workbook's first sheet being named "Sheet1". If no sheet has
@@ -837,13 +837,13 @@ Module data_RGM
             For i = 0 To Export_form.dg2.Rows.Count - 1
                 ' Excel cells are 1-based and row 1 holds the column labels, hence the +2 offset
                 ' for dg2 row 0.
-                excelSheet.Cells(i + 2, 1) = ShetColumns + (i + 1).ToString()
+                excelSheet.Cells(i + 2, 1) = rowLabel + (i + 1).ToString()
                 excelSheet.Cells(i + 2, 1).Font.Bold = True
                 excelSheet.Cells(i + 2, 1).font.size = 12
                 excelSheet.Cells(i + 2, 1).interior.color = Color.Aquamarine
             Next
             For j = 0 To Export_form.dg2.Columns.Count - 1
-                excelSheet.Cells(1, j + 2) = ShetRows + (j + 1).ToString()
+                excelSheet.Cells(1, j + 2) = columnLabel + (j + 1).ToString()
                 excelSheet.Cells(1, j + 2).Font.Bold = True
                 excelSheet.Cells(1, j + 2).font.size = 12
                 excelSheet.Cells(1, j + 2).interior.color = Color.Aquamarine
