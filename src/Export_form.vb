@@ -155,13 +155,13 @@ Public Class Export_form
                     header = Space(10)
                 End If
                 For column = 0 To dg2.ColumnCount - 1
-                    If l_a > 8 Then
-                        ' "Group" plus one digit is 6 characters, so l_a - 6 pads the header
-                        ' toward the cell width, e.g. l_a = 10 gives 4 spaces.
-                        difference = l_a - 6
+                    If max_name_length > 8 Then
+                        ' "Group" plus one digit is 6 characters, so max_name_length - 6 pads the
+                        ' header toward the cell width, e.g. max_name_length = 10 gives 4 spaces.
+                        difference = max_name_length - 6
                         header = header + "| Group" + (column + 1).ToString() + Space(difference) + "| "
                     Else
-                        difference = l_a - 6
+                        difference = max_name_length - 6
                         difference = Math.Abs(difference)
                         header = header + "| Group" + (column + 1).ToString() + Space(difference) + "| "
                     End If
@@ -169,16 +169,17 @@ Public Class Export_form
                 write.Write(header)
                 For row = 0 To dg2.RowCount - 1
                     For column = 0 To dg2.ColumnCount - 1
-                        ' An empty or missing cell is written as l_a spaces so the column keeps
-                        ' its width.
+                        ' An empty or missing cell is written as max_name_length spaces so the
+                        ' column keeps its width.
                         If String.IsNullOrEmpty(fileData(column, row)) Then
-                            difference = l_a
+                            difference = max_name_length
                             rowCells &= " | " + fileData(column, row) + Space(difference) + " |"
                         Else
-                            ' Cells are padded to width l_a, e.g. l_a = 10 and "Anna" gives 6
-                            ' spaces; values at least l_a long are written with no padding.
-                            If l_a > fileData(column, row).Length Then
-                                difference = l_a - fileData(column, row).Length
+                            ' Cells are padded to width max_name_length, e.g. max_name_length = 10
+                            ' and "Anna" gives 6 spaces; values at least max_name_length long are
+                            ' written with no padding.
+                            If max_name_length > fileData(column, row).Length Then
+                                difference = max_name_length - fileData(column, row).Length
                                 rowCells &= " | " + fileData(column, row) + Space(difference) + " |"
                             Else
                                 rowCells &= " | " + fileData(column, row) + " |"

@@ -15,7 +15,7 @@ Module data_RGM
     ''' count_teaam, so this must run again whenever count_teaam changes for the tooltip to stay
     ''' current.
     ''' </summary>
-    Public Sub Change_languege_tootiptex()
+    Public Sub Change_languege_tooltiptext()
         If My.Settings.setting_languege = Norwegian_L Then
             Import_form.menu_if.ToolTipText = "Import fra Excel eller txt fil"
             ' count_teaam + 1 is the number of grid columns the generators produce. A value of 0
@@ -124,7 +124,7 @@ Module data_RGM
     End Sub
     ''' <summary>
     ''' Sets the menu texts on both forms and the row count label for the stored language, then
-    ''' refreshes the tooltips through Change_languege_tootiptex.
+    ''' refreshes the tooltips through Change_languege_tooltiptext.
     ''' </summary>
     Public Sub Change_languege()
         If My.Settings.setting_languege = Norwegian_L Then
@@ -244,7 +244,7 @@ Module data_RGM
         ' this can exceed the number of people placed in groups.
         Import_form.l_c.Text = Tm + Import_form.dg1.RowCount.ToString
 
-        Change_languege_tootiptex()
+        Change_languege_tooltiptext()
     End Sub
     ''' <summary>
     ''' Builds the list layout: each dg2 row is one group labelled "Group n", and columns "Member 1"
@@ -295,8 +295,8 @@ Module data_RGM
             For j = 0 To len_str.Length - 1
                 sMax = Math.Max(sMax, len_str(j))
             Next
-            ' l_a receives the length of the longest imported name, counting empty ones.
-            l_a = sMax
+            ' max_name_length receives the length of the longest imported name, counting empty ones.
+            max_name_length = sMax
 
             ' A new Random is created on each call and seeded from the clock, so two calls within
             ' the same clock tick can give the same order.
@@ -981,7 +981,7 @@ Module data_RGM
             For j = 0 To len_str.Length - 1
                 sMax = Math.Max(sMax, len_str(j))
             Next
-            l_a = sMax
+            max_name_length = sMax
 
             Dim r As New Random
             Dim r_idx As Integer
