@@ -20,9 +20,8 @@ Public Class Export_form
         ' Only setting values 1 and 2 give a message; any other value shows an empty prompt.
         If My.Settings.setting_languege = 1 Then message = "Vil du skape på nytt?"
         If My.Settings.setting_languege = 2 Then message = "Do you want make new random groups?"
-        Dim total_message As String = message
         Dim style = vbOKCancel + vbQuestion + vbDefaultButton1
-        Dim response = MsgBox(total_message, style)
+        Dim response = MsgBox(message, style)
         ' Groups are only redrawn after the user confirms with OK.
         If response = vbOK Then
             Call Generate_random_list()
@@ -121,8 +120,7 @@ Public Class Export_form
         Dim created As DateTime = DateTime.Now
         Dim header As String = Nothing
         Dim rowLabel As String = Nothing
-        Dim rowCount As Integer = dg2.RowCount + 1
-        Dim fileData(dg2.ColumnCount + 1, rowCount) As String
+        Dim fileData(dg2.ColumnCount + 1, dg2.RowCount + 1) As String
         Dim rowCells As String = Nothing
         Dim createdText As String = Nothing
         ' The date is written as day.month.year   hour:minute:second, each part at least two
@@ -212,9 +210,8 @@ Public Class Export_form
         Dim message As String = ""
         If My.Settings.setting_languege = 1 Then message = "Vil du skape på nytt?"
         If My.Settings.setting_languege = 2 Then message = "Do you want make new random members?"
-        Dim total_message As String = message
         Dim style = vbOKCancel + vbQuestion + vbDefaultButton1
-        Dim response = MsgBox(total_message, style)
+        Dim response = MsgBox(message, style)
         If response = vbOK Then
             Call Generate_random_groups()
         End If

@@ -118,9 +118,8 @@ Public Class Import_form
     Public Sub Import_file()
 
         Try
-            Dim xApp As New Microsoft.Office.Interop.Excel.Application()
             Dim xWB As Microsoft.Office.Interop.Excel.Workbook = Nothing
-            Dim xWS As Microsoft.Office.Interop.Excel.Worksheet = New Microsoft.Office.Interop.Excel.Worksheet()
+            Dim xWS As Microsoft.Office.Interop.Excel.Worksheet
 
             Dim lines() As String
             Dim list As ArrayList = New ArrayList()
@@ -142,7 +141,7 @@ Public Class Import_form
 
                 If ext = ".xlsx" Or ext = ".xls" Then
 
-                    xWB = DirectCast(GetObject(fileName), Microsoft.Office.Interop.Excel.Workbook)
+                    xWB = GetObject(fileName)
 
 
                     xWS = xWB.Worksheets(1)
@@ -261,7 +260,6 @@ Public Class Import_form
         End If
 
 
-        Dim endr As Integer
         Try
 
             Dim result = MsgBox(message, MsgBoxStyle.YesNo)
@@ -272,8 +270,7 @@ Public Class Import_form
 
                     For Each row As DataGridViewRow In dg1.SelectedRows
 
-                        endr = row.Index
-                        list.Add(endr)
+                        list.Add(row.Index)
 
                     Next
 
@@ -281,8 +278,7 @@ Public Class Import_form
                     ' indexes still to be removed valid. With rows 2 and 5 selected, 5 goes first
                     ' and then 2. In ascending order, removing 2 would shift the old row 5 to
                     ' index 4, and index 5 would hit the wrong row.
-                    Dim objReverser As Object = New MyReverserClass()
-                    list.Sort(objReverser)
+                    list.Sort(New MyReverserClass())
 
                     For f = 0 To list.Count - 1
                         dtable.Rows.RemoveAt(list(f))
@@ -772,15 +768,13 @@ Public Class Import_form
 
     Private Sub Multi()
 
-        Dim endr As Integer
         Dim list As ArrayList = New ArrayList()
         Dim txt As String = ""
 
 
         For Each row As DataGridViewRow In dg1.SelectedRows
 
-            endr = row.Index
-            list.Add(endr)
+            list.Add(row.Index)
 
         Next
         For b = 0 To list.Count - 1

@@ -6,10 +6,6 @@ Namespace Global.Microsoft.Office.Interop.Excel
         Friend ReadOnly Book As Workbook
         Friend ReadOnly Sheet As IXLWorksheet
 
-        ''' <summary>A sheet of no workbook yet.</summary>
-        Public Sub New()
-        End Sub
-
         Friend Sub New(book As Workbook, sheet As IXLWorksheet)
             Me.Book = book
             Me.Sheet = sheet
