@@ -69,29 +69,29 @@ Public Class Cnl
         Dim rb_new_text As String = ""
         ' Activated fires on each focus, so labels follow a changed setting; values other than 1
         ' or 2 leave them blank.
-        If My.Settings.setting_languege = 1 Then
+        If My.Settings.setting_languege = Norwegian_L Then
             l1_text = "fra"
         End If
-        If My.Settings.setting_languege = 1 Then
+        If My.Settings.setting_languege = Norwegian_L Then
             rb_new_text = "Skap en ny list"
         End If
-        If My.Settings.setting_languege = 1 Then
+        If My.Settings.setting_languege = Norwegian_L Then
             l2_text = "til"
         End If
-        If My.Settings.setting_languege = 1 Then
+        If My.Settings.setting_languege = Norwegian_L Then
             rb_c_text = "Legg til Import list"
         End If
-        If My.Settings.setting_languege = 2 Then
+        If My.Settings.setting_languege = English_L Then
             l1_text = "from"
         End If
-        If My.Settings.setting_languege = 2 Then
+        If My.Settings.setting_languege = English_L Then
             rb_new_text = "Create new list"
         End If
-        If My.Settings.setting_languege = 2 Then
+        If My.Settings.setting_languege = English_L Then
             rb_c_text = "Add to the current Import list"
         End If
 
-        If My.Settings.setting_languege = 2 Then
+        If My.Settings.setting_languege = English_L Then
             l2_text = "to"
         End If
         l1.Text = l1_text

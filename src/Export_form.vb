@@ -18,8 +18,8 @@ Public Class Export_form
     Private Sub NewGenerateGroupToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles cmenu_e_nrg.Click
         Dim message As String = ""
         ' Only setting values 1 and 2 give a message; any other value shows an empty prompt.
-        If My.Settings.setting_languege = 1 Then message = "Vil du skape på nytt?"
-        If My.Settings.setting_languege = 2 Then message = "Do you want make new random groups?"
+        If My.Settings.setting_languege = Norwegian_L Then message = "Vil du skape på nytt?"
+        If My.Settings.setting_languege = English_L Then message = "Do you want make new random groups?"
         Dim style = vbOKCancel + vbQuestion + vbDefaultButton1
         Dim response = MsgBox(message, style)
         ' Groups are only redrawn after the user confirms with OK.
@@ -36,10 +36,10 @@ Public Class Export_form
         Dim txtSearch As String = Nothing
         Dim txtFound As String = Nothing
         Dim txt As String = Nothing
-        If My.Settings.setting_languege = 1 Then txt = "Søk"
-        If My.Settings.setting_languege = 2 Then txt = "Search"
-        If My.Settings.setting_languege = 1 Then txtFound = "Ingen data funnet"
-        If My.Settings.setting_languege = 2 Then txtFound = "No data found"
+        If My.Settings.setting_languege = Norwegian_L Then txt = "Søk"
+        If My.Settings.setting_languege = English_L Then txt = "Search"
+        If My.Settings.setting_languege = Norwegian_L Then txtFound = "Ingen data funnet"
+        If My.Settings.setting_languege = English_L Then txtFound = "No data found"
         Try
             Dim rowNumFound As Integer
             Dim colNumFound As Integer
@@ -208,8 +208,8 @@ Public Class Export_form
 
     Private Sub Cmenu_e_grm_Click(sender As Object, e As EventArgs) Handles cmenu_e_grm.Click
         Dim message As String = ""
-        If My.Settings.setting_languege = 1 Then message = "Vil du skape på nytt?"
-        If My.Settings.setting_languege = 2 Then message = "Do you want make new random members?"
+        If My.Settings.setting_languege = Norwegian_L Then message = "Vil du skape på nytt?"
+        If My.Settings.setting_languege = English_L Then message = "Do you want make new random members?"
         Dim style = vbOKCancel + vbQuestion + vbDefaultButton1
         Dim response = MsgBox(message, style)
         If response = vbOK Then

@@ -799,24 +799,24 @@ Public Class Import_form
         Dim txt As String = Nothing
         Dim txt4 As String = Nothing
 
-        If My.Settings.setting_languege = 1 Then
+        If My.Settings.setting_languege = Norwegian_L Then
             txt_info = "Import skjemaet er tomt"
         End If
-        If My.Settings.setting_languege = 2 Then
+        If My.Settings.setting_languege = English_L Then
             txt_info = "Import form is empety"
         End If
 
-        If My.Settings.setting_languege = 1 Then
+        If My.Settings.setting_languege = Norwegian_L Then
             txt = "Skrive antallet som skal plukkes"
         End If
-        If My.Settings.setting_languege = 2 Then
+        If My.Settings.setting_languege = English_L Then
             txt = "Please write count"
         End If
 
-        If My.Settings.setting_languege = 1 Then
+        If My.Settings.setting_languege = Norwegian_L Then
             txt4 = "Put tall mindre eller like antall skjemaet"
         End If
-        If My.Settings.setting_languege = 2 Then
+        If My.Settings.setting_languege = English_L Then
             txt4 = "Put number less or like count form"
         End If
         Dim list As ArrayList = New ArrayList()
@@ -1048,24 +1048,24 @@ Public Class Import_form
 
         Dim r As New Random()
 
-        If My.Settings.setting_languege = 1 Then
+        If My.Settings.setting_languege = Norwegian_L Then
             txt_msg3 = "For å bytte rekkevidde gå til Menu/Innstilling/Min-Max"
         End If
-        If My.Settings.setting_languege = 2 Then
+        If My.Settings.setting_languege = English_L Then
             txt_msg3 = "For change range go to Menu/Setting/Min-Max"
         End If
 
-        If My.Settings.setting_languege = 1 Then
+        If My.Settings.setting_languege = Norwegian_L Then
             txt_msg2 = "Trykk F1 til ny random"
         End If
-        If My.Settings.setting_languege = 2 Then
+        If My.Settings.setting_languege = English_L Then
             txt_msg2 = "Press F1 to new random"
         End If
 
-        If My.Settings.setting_languege = 1 Then
+        If My.Settings.setting_languege = Norwegian_L Then
             txt_msg1 = "Rekkevidde (" & My.Settings.Setting_min.ToString & "," & My.Settings.Setting_max.ToString & ")"
         End If
-        If My.Settings.setting_languege = 2 Then
+        If My.Settings.setting_languege = English_L Then
             txt_msg1 = "Range (" & My.Settings.Setting_min.ToString & "," & My.Settings.Setting_max.ToString & ")"
         End If
 

@@ -1,8 +1,7 @@
 Public Class Prfl
     Private Sub T1_KeyPress(sender As Object, e As KeyPressEventArgs) Handles t1.KeyPress
-        ' Only digits, Backspace (Chr(8)) and Enter get through; any other key is blocked and
-        ' shows an error.
-        If Not e.KeyChar = Chr(8) AndAlso Not (Char.IsNumber(e.KeyChar) Or e.KeyChar = ChrW(Keys.Enter)) Then
+        ' Only digits, Backspace and Enter get through; any other key is blocked and shows an error.
+        If Not e.KeyChar = ChrW(Keys.Back) AndAlso Not (Char.IsNumber(e.KeyChar) Or e.KeyChar = ChrW(Keys.Enter)) Then
             MessageBox.Show("Invalid Input! Numbers Only.", "Error Message", MessageBoxButtons.OK, MessageBoxIcon.Error)
             e.Handled = True
         End If

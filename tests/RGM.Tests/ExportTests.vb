@@ -75,7 +75,7 @@ Public Class ExportTests
                         Assert.True(export.dg2.Rows(1).Selected)
                         Program.Answer(Program.Enter("Ann"), Program.Click("OK"))
                         export.cmenu_e_search.PerformClick()
-                        Assert.Equal(If(RGM.My.Settings.setting_languege = 1, "Ingen data funnet", "No data found"), Program.Messages.Last())
+                        Assert.Equal(If(RGM.My.Settings.setting_languege = RGM.Import_form.Norwegian_L, "Ingen data funnet", "No data found"), Program.Messages.Last())
                     End Sub)
     End Sub
 

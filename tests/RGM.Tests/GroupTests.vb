@@ -92,7 +92,7 @@ Public Class GroupTests
                         Assert.True(main.Enabled)
                         Program.Answer(Pick("5"), Program.Click("OK"))
                         main.cmenu_pick_random.PerformClick()
-                        Assert.Equal(If(RGM.My.Settings.setting_languege = 1, "Put tall mindre eller like antall skjemaet", "Put number less or like count form"), Program.Messages.Last())
+                        Assert.Equal(If(RGM.My.Settings.setting_languege = RGM.Import_form.Norwegian_L, "Put tall mindre eller like antall skjemaet", "Put number less or like count form"), Program.Messages.Last())
                         ' An empty count is refused, and the dialog stays open for another try.
                         Program.Answer(Pick(""), Program.Click("OK"), Sub(f) Program.Forms.Prfl.Cancel_Button.PerformClick())
                         main.cmenu_pick_random.PerformClick()

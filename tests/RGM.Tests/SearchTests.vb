@@ -10,7 +10,7 @@ Public Class SearchTests
                         Assert.Equal({2}, main.dg1.SelectedRows.Cast(Of DataGridViewRow)().Select(Function(r) r.Index))
                         Program.Answer(Program.Enter("Ann"), Program.Click("OK"))
                         main.menu_search.PerformClick()
-                        Assert.Equal(If(RGM.My.Settings.setting_languege = 1, "Ingen data funnet", "No data found"), Program.Messages.Last())
+                        Assert.Equal(If(RGM.My.Settings.setting_languege = RGM.Import_form.Norwegian_L, "Ingen data funnet", "No data found"), Program.Messages.Last())
                     End Sub)
     End Sub
 
