@@ -797,7 +797,7 @@ Public Class Import_form
     Public Sub Pick_random()
         Dim txt_info As String = Nothing
         Dim txt As String = Nothing
-        Dim txt4 As String = Nothing
+        Dim txt_too_many As String = Nothing
 
         If My.Settings.setting_languege = Norwegian_L Then
             txt_info = "Import skjemaet er tomt"
@@ -814,10 +814,10 @@ Public Class Import_form
         End If
 
         If My.Settings.setting_languege = Norwegian_L Then
-            txt4 = "Put tall mindre eller like antall skjemaet"
+            txt_too_many = "Put tall mindre eller like antall skjemaet"
         End If
         If My.Settings.setting_languege = English_L Then
-            txt4 = "Put number less or like count form"
+            txt_too_many = "Put number less or like count form"
         End If
         Dim list As ArrayList = New ArrayList()
         Dim list_p As ArrayList = New ArrayList()
@@ -890,7 +890,7 @@ Public Class Import_form
 
                     Else
 
-                        MsgBox(txt4, MsgBoxStyle.Information)
+                        MsgBox(txt_too_many, MsgBoxStyle.Information)
 
 
                     End If

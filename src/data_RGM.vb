@@ -232,17 +232,17 @@ Module data_RGM
             Export_form.cmenu_e_grm.Text = "New Generate Random members"
 
         End If
-        ' Tm stays "" for an unknown language value, so the label then shows only the number.
-        Dim Tm As String = ""
+        ' count_text stays "" for an unknown language value, so the label then shows only the number.
+        Dim count_text As String = ""
         If My.Settings.setting_languege = Norwegian_L Then
-            Tm = "Antall: "
+            count_text = "Antall: "
         End If
         If My.Settings.setting_languege = English_L Then
-            Tm = "Count: "
+            count_text = "Count: "
         End If
         ' dg1.RowCount counts every row, including empty names that the generators later drop, so
         ' this can exceed the number of people placed in groups.
-        Import_form.l_c.Text = Tm + Import_form.dg1.RowCount.ToString
+        Import_form.l_c.Text = count_text + Import_form.dg1.RowCount.ToString
 
         Change_languege_tooltiptext()
     End Sub
